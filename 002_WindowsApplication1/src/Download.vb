@@ -27,7 +27,11 @@ Public Class Download
         Dim targetFull As String = Path.GetFullPath(target)
         Return targetFull.StartsWith(baseFull, StringComparison.OrdinalIgnoreCase)
     End Function
-    Public Sub update(ByRef filecontent As String, ByVal path As String, ByRef bar As ProgressBar)
+    Public Sub Install_Item(ByVal url As String, ByVal path As String, ByRef bar As ProgressBar)
+        ' The download list at url holds one line per file: url;relative path;md5.
+        Extract(New WebClient().DownloadString(url), path, bar)
+    End Sub
+    Public Sub Extract(ByRef filecontent As String, ByVal path As String, ByRef bar As ProgressBar)
         Dim sr As StringReader = New StringReader(filecontent)
         Dim delimits(1) As String
 
