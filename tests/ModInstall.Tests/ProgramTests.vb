@@ -6,7 +6,7 @@ Imports System.Threading
 Imports System.Xml.Linq
 Imports Xunit
 
-''' <summary>The stand-in download server (stubs/server on 127.0.0.1:8765), as its README starts it.</summary>
+''' <summary>The stand-in download server (stubs/server on 127.0.0.1:8765), as stubs/start starts it.</summary>
 Public NotInheritable Class StandInServer
     Implements IDisposable
 
@@ -56,7 +56,6 @@ Public Class ProgramTests
             If (id <> "") = shown Then Return id
             Thread.Sleep(100)
         Next
-        Process.Start("import", "-window root /tmp/fail.png").WaitForExit()
         Throw New TimeoutException(title)
     End Function
 
@@ -64,6 +63,7 @@ Public Class ProgramTests
     Private Shared Sub Click(ByVal title As String, ByVal width As Integer, ByVal height As Integer, ByVal x As Integer, ByVal y As Integer)
         Dim id As String = WaitFor(title, True)
         Dim size As Dictionary(Of String, Integer) = Xdotool("getwindowgeometry --shell " & id).Split(ControlChars.Lf).Select(Function(line) line.Split("="c)).ToDictionary(Function(pair) pair(0), Function(pair) CInt(pair(1)))
+        ' A window that has only just appeared may miss a click.
         Thread.Sleep(500)
         Xdotool("mousemove --window " & id & " " & (x * size("WIDTH") \ width) & " " & (y * size("HEIGHT") \ height) & " click 1")
         Thread.Sleep(300)
@@ -148,16 +148,16 @@ Public Class ProgramTests
 
     <Fact>
     Public Sub Weather_OK_leaves_a_BasicHome_that_has_the_mod_markers_as_it_is()
-        Dim file As String = Path.Combine(skin, "BasicHome.xml")
-        Dim modded As String = IO.File.ReadAllText(file).Replace("  <controls>", "  <controls>" & vbCrLf & "<!--sellezo - Weather Summary MOD -->" & vbCrLf & "<!--sellezo - Clock/Weather MOD -->")
-        IO.File.WriteAllText(file, modded)
+        Dim basicHome As String = Path.Combine(skin, "BasicHome.xml")
+        Dim modded As String = File.ReadAllText(basicHome).Replace("  <controls>", "  <controls>" & vbCrLf & "<!--sellezo - Weather Summary MOD -->" & vbCrLf & "<!--sellezo - Clock/Weather MOD -->")
+        File.WriteAllText(basicHome, modded)
         Run(Sub()
                 ClickInstall(185, 582) ' OK
                 ClickWeather(141, 586) ' OK
                 WaitFor("Weather Backgrounds", False)
             End Sub)
 
-        Assert.Equal(modded, IO.File.ReadAllText(file))
+        Assert.Equal(modded, File.ReadAllText(basicHome))
     End Sub
 End Class
 
