@@ -28,9 +28,15 @@ Public Class Choose_Images
                     ' The key is a new GUID rather than the file name, so a thumbnail can move
                     ' between the two lists without its key clashing.
                     ImageKey = System.Guid.NewGuid.ToString
-                    fs = New FileStream(path_name, FileMode.Open)
-                    Dim AnImage As Image = Image.FromStream(fs)
-                    fs.Close()
+                    ' Opened for reading only. The image kept is a copy that does not need the
+                    ' stream, which is closed even when the file is not an image.
+                    fs = New FileStream(path_name, FileMode.Open, FileAccess.Read)
+                    Dim AnImage As Image
+                    Try
+                        AnImage = New Bitmap(Image.FromStream(fs))
+                    Finally
+                        fs.Close()
+                    End Try
                     ILS.Images.Add(ImageKey, AnImage)
                     LVS.Items.Add(file_name, ImageKey)
                 End If
@@ -51,9 +57,13 @@ Public Class Choose_Images
                 ' appears in only one of the two lists.
                 If LVS.FindItemWithText(file_name2) Is Nothing Then 'check that the file isn't already in the selected list
                     ImageKey2 = System.Guid.NewGuid.ToString
-                    fs2 = New FileStream(path_name2, FileMode.Open)
-                    Dim AnImage2 As Image = Image.FromStream(fs2)
-                    fs2.Close()
+                    fs2 = New FileStream(path_name2, FileMode.Open, FileAccess.Read)
+                    Dim AnImage2 As Image
+                    Try
+                        AnImage2 = New Bitmap(Image.FromStream(fs2))
+                    Finally
+                        fs2.Close()
+                    End Try
                     ILB.Images.Add(ImageKey2, AnImage2)
                     LVB.Items.Add(file_name2, ImageKey2)
                 End If

@@ -7,8 +7,9 @@ Public Class Housekeeping
         Dim sNewLine As String = vbNewLine
         Dim sTemp As String = Environ("temp")
         sCommand = sCommand & "echo off" & sNewLine
-        ' Pause so the running installer can exit first.
-        sCommand = sCommand & "sleep 5" & sNewLine
+        ' Six pings one second apart pause about five seconds, so the running installer can exit
+        ' first.
+        sCommand = sCommand & "ping -n 6 127.0.0.1 > nul" & sNewLine
         sCommand = sCommand + "del """ & sTemp & "\BasicHome_Slide_Show#.exe""" & sNewLine
         ' The batch file deletes itself last.
         sCommand = sCommand & "del """ & sTemp & "\BHSS_post.bat""" & sNewLine

@@ -82,7 +82,7 @@ Public Class ChooseImagesTests
         Dim temp As String = Path.Combine(StandIn.Prepare(), "temp")
         Assert.IsType(Of System.ComponentModel.Win32Exception)(StandIn.CloseReportingError(Opened()))
 
-        Assert.Equal("echo off" & vbCrLf & "sleep 5" & vbCrLf &
+        Assert.Equal("echo off" & vbCrLf & "ping -n 6 127.0.0.1 > nul" & vbCrLf &
                      "del """ & temp & "\BasicHome_Slide_Show#.exe""" & vbCrLf &
                      "del """ & temp & "\BHSS_post.bat""" & vbCrLf,
                      File.ReadAllText(Path.Combine(temp, "BHSS_post.bat")))
