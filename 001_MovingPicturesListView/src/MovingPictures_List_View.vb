@@ -9,9 +9,6 @@ Public Class MovingPictures_List_View
     Private Sub Process()
         Dim Common As New Common, myPath As String = ""
 
-        ' A failing step is skipped and later steps still run.
-        On Error Resume Next
-
         myPath = Common.GetSkinPath 'get current skin path used by MediaPortal
 
         Dim Adjustment As Integer

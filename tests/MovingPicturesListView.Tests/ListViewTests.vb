@@ -22,6 +22,17 @@ Public Class ListViewTests
     End Sub
 
     <Fact>
+    Public Sub Accept_reports_a_missing_skin_folder_and_does_not_end()
+        Directory.Delete(StandIn.Skin(StandIn.Prepare()), True)
+        Dim form As New MovingPictures_List_View.MovingPictures_List_View()
+        form.Show()
+
+        Assert.ThrowsAny(Of IOException)(Sub() CType(form.Controls("Accept"), Button).PerformClick())
+        Assert.False(form.IsDisposed)
+        form.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub Closing_writes_the_cleanup_batch()
         Dim temp As String = Path.Combine(StandIn.Prepare(), "temp")
         Dim form As New MovingPictures_List_View.MovingPictures_List_View()
