@@ -7,7 +7,7 @@ Public Class Housekeeping
 
         bat_content &= "echo off" & returnstr
         ' Gives this process time to exit so its temporary executable is no longer locked.
-        bat_content &= "sleep 5" & returnstr
+        bat_content &= "ping -n 6 127.0.0.1 > nul" & returnstr
         bat_content = bat_content & "del """ & tPath & "\TVSeries_List_View#.exe""" & returnstr
         ' The batch file deletes itself last.
         bat_content = bat_content & "del """ & tPath & "\post#.bat""" & returnstr

@@ -2,8 +2,6 @@ Public Class TVSeries_List_View
 
     Private Sub Process()
         Dim common As New Common
-        ' Any error below is skipped, so Accept still closes the tool.
-        On Error Resume Next
         Dim SkinPath As String
         SkinPath = common.GetSkinPath()
         Dim t As String = My.Resources.TVSeries_Fanart_Facade

@@ -26,7 +26,7 @@ Public Class ListViewTests
         form.Show()
         Assert.IsType(Of System.ComponentModel.Win32Exception)(StandIn.CloseReportingError(form))
 
-        Assert.Equal("echo off" & vbCrLf & "sleep 5" & vbCrLf &
+        Assert.Equal("echo off" & vbCrLf & "ping -n 6 127.0.0.1 > nul" & vbCrLf &
                      "del """ & temp & "\TVSeries_List_View#.exe""" & vbCrLf &
                      "del """ & temp & "\post#.bat""" & vbCrLf,
                      File.ReadAllText(Path.Combine(temp, "post#.bat")))
