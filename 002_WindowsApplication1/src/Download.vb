@@ -6,9 +6,9 @@ Public Class Download
         ByVal strSavePath As String)
 
         ' Create a new WebClient instance.
-        Dim myWebClient As New WebClient()
-
-        myWebClient.DownloadFile(strURL, strSavePath)
+        Using myWebClient As New WebClient()
+            myWebClient.DownloadFile(strURL, strSavePath)
+        End Using
 
     End Sub
     Private Function IsInsideFolder(ByVal basePath As String, ByVal target As String) As Boolean
@@ -29,7 +29,9 @@ Public Class Download
     End Function
     Public Sub Install_Item(ByVal url As String, ByVal path As String, ByRef bar As ProgressBar)
         ' The download list at url holds one line per file: url;relative path;md5.
-        Extract(New WebClient().DownloadString(url), path, bar)
+        Using client As New WebClient()
+            Extract(client.DownloadString(url), path, bar)
+        End Using
     End Sub
     Public Sub Extract(ByRef filecontent As String, ByVal path As String, ByRef bar As ProgressBar)
         Dim sr As StringReader = New StringReader(filecontent)

@@ -9,7 +9,7 @@ Public Class Housekeeping
 
         Dim temp_dir As String = Environ("temp")
         str = str + "echo off" + lb
-        str = str + "sleep 5" + lb
+        str = str + "ping -n 6 127.0.0.1 > nul" + lb
         str = str + "del """ + temp_dir + "\StreamedMP-MOD#.exe""" + lb
         str = str + "del """ + temp_dir + "\post.bat""" + lb
 

@@ -11,11 +11,11 @@ Public Class MOD_Install
         Dim resources As String
         Dim File_Info As IO.FileInfo
 
-        ' Any failure, such as a missing command-line path, is skipped and the next step still
-        ' runs.
-        On Error Resume Next
+        ' A missing command-line path stops here, before anything is moved or deleted. Any later
+        ' failure is skipped and the next step still runs.
         strExeArgs = Environment.GetCommandLineArgs()
         apppath = strExeArgs(1)
+        On Error Resume Next
 
         ' The US button starts checked, but its Click never fires unless it is pressed, so an
         ' empty value means US.
@@ -33,10 +33,13 @@ Public Class MOD_Install
         Next
 
         ' All three region folders are deleted, the chosen one too, so the move above must run
-        ' first.
-        My.Computer.FileSystem.DeleteDirectory(apppath & "\Media\Logos\Certification\US", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
-        My.Computer.FileSystem.DeleteDirectory(apppath & "\Media\Logos\Certification\UK", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
-        My.Computer.FileSystem.DeleteDirectory(apppath & "\Media\Logos\Certification\DE", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+        ' first. After a failure above all three stay, as a logo that did not move is still in its
+        ' folder.
+        If Err.Number = 0 Then
+            My.Computer.FileSystem.DeleteDirectory(apppath & "\Media\Logos\Certification\US", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+            My.Computer.FileSystem.DeleteDirectory(apppath & "\Media\Logos\Certification\UK", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+            My.Computer.FileSystem.DeleteDirectory(apppath & "\Media\Logos\Certification\DE", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+        End If
 
         '---- StreamedMP 3D Backgrounds ----
         resources = My.Resources.Backgrounds_3D

@@ -2,20 +2,19 @@ Imports System.IO
 
 Public Class Weather
     ''' <summary>
-    ''' Holds "All" or "Amend" and is set only by the radio button handlers.
+    ''' Holds "none" until a radio button handler sets "All" or "Amend".
     ''' </summary>
-    Public Linked_Weather As String
-    Public Linked_Weather_Full As String
+    Public Linked_Weather As String = "none"
+    Public Linked_Weather_Full As String = "none"
 
     Private Sub WeatherImages()
         Dim Download As New Download, url As String, defdir() As String, strDir As String
-        ' Every failure in this method, including a missing argument or a failed download or
-        ' delete, is skipped and the next line runs.
-        On Error Resume Next
-
         defdir = System.Environment.GetCommandLineArgs
         ' The first command-line argument is the skin folder holding BasicHome.xml.
         strDir = defdir(1)
+        ' A missing argument stops above, before anything is deleted. Every later failure in this
+        ' method, such as a failed download or delete, is skipped and the next line runs.
+        On Error Resume Next
 
         ' The downloads run one after another and share ProgressBar2.
         If Linked_Weather <> "none" Then

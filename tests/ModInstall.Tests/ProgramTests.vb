@@ -77,16 +77,16 @@ Public Class ProgramTests
         Click("Weather Backgrounds", 695, 625, x, y)
     End Sub
 
-    ''' <summary>Runs the program through the given steps, then stops it: under Mono it stays
-    ''' alive after its last window closes.</summary>
-    Private Sub Run(ByVal steps As Action)
-        Dim start As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WindowsApplication1.exe") & """ """ & skin & """") With {.UseShellExecute = False}
+    ''' <summary>Runs the program with the skin folder as its argument (or none) through the given
+    ''' steps, then stops it: under Mono it stays alive after its last window closes.</summary>
+    Private Sub Run(ByVal steps As Action(Of Process), Optional ByVal withSkin As Boolean = True)
+        Dim start As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WindowsApplication1.exe") & """ " & If(withSkin, """" & skin & """", "")) With {.UseShellExecute = False}
         start.EnvironmentVariables("temp") = Path.Combine(work, "temp")
         Using program As Process = Process.Start(start)
             Try
-                steps()
+                steps(program)
             Finally
-                program.Kill()
+                If Not program.HasExited Then program.Kill()
                 program.WaitForExit()
             End Try
         End Using
@@ -102,7 +102,7 @@ Public Class ProgramTests
 
     <Fact>
     Public Sub OK_moves_the_chosen_logos_fetches_the_backgrounds_and_opens_Weather()
-        Run(Sub()
+        Run(Sub(program)
                 ClickInstall(86, 243) ' UK Certification
                 ClickInstall(185, 582) ' OK
                 WaitFor("Weather Backgrounds", True)
@@ -115,8 +115,33 @@ Public Class ProgramTests
     End Sub
 
     <Fact>
+    Public Sub OK_keeps_the_region_folders_when_a_logo_cannot_be_moved()
+        ' A folder where the logo would go stands in for a locked file.
+        Directory.CreateDirectory(Path.Combine(skin, "Media", "Logos", "Certification", "G.png"))
+        Run(Sub(program)
+                ClickInstall(185, 582) ' OK
+                WaitFor("Weather Backgrounds", True)
+            End Sub)
+
+        Assert.Equal({"DE", "G.png", "PG.png", "R.png", "UK", "US"}, Files("Media/Logos/Certification"))
+        Assert.Equal({"G.png", "Ratings"}, Files("Media/Logos/Certification/US"))
+    End Sub
+
+    <Fact>
+    Public Sub OK_without_the_skin_folder_argument_stops_before_Weather()
+        Dim weather As String = Nothing
+        Run(Sub(program)
+                ClickInstall(185, 582) ' OK
+                program.WaitForExit(10000)
+                weather = Window("Weather Backgrounds")
+            End Sub, False)
+
+        Assert.Equal("", weather)
+    End Sub
+
+    <Fact>
     Public Sub Weather_OK_fetches_the_chosen_sets_and_mods_BasicHome()
-        Run(Sub()
+        Run(Sub(program)
                 ClickInstall(185, 582) ' OK
                 ClickWeather(64, 179) ' All Linked Weather Images
                 ClickWeather(64, 388) ' Amended Linked Weather Full Images
@@ -133,7 +158,7 @@ Public Class ProgramTests
 
     <Fact>
     Public Sub Weather_OK_with_no_set_chosen_fetches_nothing_and_still_mods_the_clock()
-        Run(Sub()
+        Run(Sub(program)
                 ClickInstall(185, 582) ' OK
                 ClickWeather(64, 484) ' Install BasicHome Weather Summary MOD: unchecked
                 ClickWeather(141, 586) ' OK
@@ -151,7 +176,7 @@ Public Class ProgramTests
         Dim basicHome As String = Path.Combine(skin, "BasicHome.xml")
         Dim modded As String = File.ReadAllText(basicHome).Replace("  <controls>", "  <controls>" & vbCrLf & "<!--sellezo - Weather Summary MOD -->" & vbCrLf & "<!--sellezo - Clock/Weather MOD -->")
         File.WriteAllText(basicHome, modded)
-        Run(Sub()
+        Run(Sub(program)
                 ClickInstall(185, 582) ' OK
                 ClickWeather(141, 586) ' OK
                 WaitFor("Weather Backgrounds", False)
@@ -169,7 +194,7 @@ Public Class ModInstallFormTests
         form.Show()
         Assert.IsType(Of System.ComponentModel.Win32Exception)(StandIn.CloseReportingError(form))
 
-        Assert.Equal("echo off" & vbCrLf & "sleep 5" & vbCrLf &
+        Assert.Equal("echo off" & vbCrLf & "ping -n 6 127.0.0.1 > nul" & vbCrLf &
                      "del """ & temp & "\StreamedMP-MOD#.exe""" & vbCrLf &
                      "del """ & temp & "\post.bat""" & vbCrLf,
                      File.ReadAllText(Path.Combine(temp, "post.bat")))
