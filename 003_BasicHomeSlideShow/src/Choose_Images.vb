@@ -33,7 +33,9 @@ Public Class Choose_Images
                     fs = New FileStream(path_name, FileMode.Open, FileAccess.Read)
                     Dim AnImage As Image
                     Try
-                        AnImage = New Bitmap(Image.FromStream(fs))
+                        Using loaded As Image = Image.FromStream(fs)
+                            AnImage = New Bitmap(loaded)
+                        End Using
                     Finally
                         fs.Close()
                     End Try
@@ -60,7 +62,9 @@ Public Class Choose_Images
                     fs2 = New FileStream(path_name2, FileMode.Open, FileAccess.Read)
                     Dim AnImage2 As Image
                     Try
-                        AnImage2 = New Bitmap(Image.FromStream(fs2))
+                        Using loaded As Image = Image.FromStream(fs2)
+                            AnImage2 = New Bitmap(loaded)
+                        End Using
                     Finally
                         fs2.Close()
                     End Try
