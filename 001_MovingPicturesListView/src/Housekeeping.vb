@@ -4,18 +4,17 @@ Public Class Housekeeping
 
     Public Sub HouseKeeping()
         Dim BatchCmdFile As String = ""
-        Dim vbcrlf As String = Chr(13) + Chr(10)
         Dim sTemp As String = Environ("temp")
         Dim oApp As ProcessStartInfo
 
         'Sleep 5 seconds
-        BatchCmdFile = BatchCmdFile + "echo off" & vbcrlf
+        BatchCmdFile = BatchCmdFile + "echo off" & vbCrLf
         ' Six pings one second apart wait about five seconds, so this program has exited before
         ' its file is deleted.
-        BatchCmdFile = BatchCmdFile + "ping -n 6 127.0.0.1 > nul" & vbcrlf
-        BatchCmdFile = BatchCmdFile + "del """ & sTemp & "\MovingPictures_List_View#.exe""" & vbcrlf
+        BatchCmdFile = BatchCmdFile + "ping -n 6 127.0.0.1 > nul" & vbCrLf
+        BatchCmdFile = BatchCmdFile + "del """ & sTemp & "\MovingPictures_List_View#.exe""" & vbCrLf
         ' The batch file deletes itself last.
-        BatchCmdFile = BatchCmdFile + "del """ & sTemp & "\post#.bat""" & vbcrlf
+        BatchCmdFile = BatchCmdFile + "del """ & sTemp & "\post#.bat""" & vbCrLf
 
         'clean up
         File.WriteAllText(sTemp & "\post#.bat", BatchCmdFile)

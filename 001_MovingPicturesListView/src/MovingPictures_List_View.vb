@@ -22,16 +22,16 @@ Public Class MovingPictures_List_View
         moving_backdrops = My.Resources.movingpictures_fanart_facade
 
         ' At 15 rows: posY = 465 - 420 = 45, height = 250 + 450 = 700.
-        Dim new_y_poition As Integer, new_height As Integer
+        Dim new_y_position As Integer, new_height As Integer
         'adjust facade
         'Row Width = 42
         'factor = (X - 5) * Width
         'Change height settings
         'Height = 250 + ((Row Count - 5) * Row Height)
-        Adjustment = (Size.Value - 5) * 42 : new_y_poition = 465 - Adjustment
+        Adjustment = (Size.Value - 5) * 42 : new_y_position = 465 - Adjustment
         Adjustment = (Size.Value - 5) * (40 + 5) : new_height = 250 + Adjustment 'Adjusted Cover height + Default Text Area Height
         ' LTrim drops the leading space Str puts before positive numbers.
-        moving_backdrops = moving_backdrops.Replace("[posY]", LTrim(Str(new_y_poition)))
+        moving_backdrops = moving_backdrops.Replace("[posY]", LTrim(Str(new_y_position)))
         moving_backdrops = moving_backdrops.Replace("[height]", LTrim(Str(new_height)))
         My.Computer.FileSystem.WriteAllText(String.Concat(myPath, "movingpictures.fanart.facade.xml"), moving_backdrops, False)
 
@@ -39,7 +39,7 @@ Public Class MovingPictures_List_View
         ' 430 = 640.
         moving_backdrops = My.Resources.movingpictures_fanart_background_overlays
         Adjustment = (Size.Value - 5) * (39 + 4) : new_height = 210 + Adjustment
-        moving_backdrops = moving_backdrops.Replace("[posY]", LTrim(Str(new_y_poition)))
+        moving_backdrops = moving_backdrops.Replace("[posY]", LTrim(Str(new_y_position)))
         moving_backdrops = moving_backdrops.Replace("[height]", LTrim(Str(new_height)))
         My.Computer.FileSystem.WriteAllText(String.Concat(myPath, "movingpictures.fanart.background.overlays.xml"), moving_backdrops, False)
 
