@@ -41,7 +41,7 @@ Public Class Download
         delimits(1) = "|"
         Dim fields() As String
         Dim url As String
-        Dim sp As String
+        Dim savePath As String
         Dim current_MD5 As String
         Dim external_MD5 As String
 
@@ -63,13 +63,13 @@ Public Class Download
                 If bar.Value > bar.Maximum Then bar.Value = bar.Maximum
                 bar.Refresh()
                 url = fields(0)
-                sp = path & fields(1)
-                If Not IsInsideFolder(path, sp) Then Continue While
+                savePath = path & fields(1)
+                If Not IsInsideFolder(path, savePath) Then Continue While
                 external_MD5 = fields(2).ToLower
-                current_MD5 = MD5.md5_file(sp).ToLower
+                current_MD5 = MD5.md5_file(savePath).ToLower
                 If external_MD5 <> current_MD5 Then
                     'File version changed or new file -> download
-                    DownloadFile(url, sp)
+                    DownloadFile(url, savePath)
                 End If
             End While
         End Using

@@ -4,7 +4,7 @@ Imports System.Security.Cryptography
 Module MD5
     Public Function md5_file(ByVal filePath As String) As String
         Dim fileBytes As Byte()
-        Dim temp As String = ""
+        Dim md5hash As String = ""
 
         If File.Exists(filePath) Then
             Dim md5Object As New MD5CryptoServiceProvider()
@@ -15,10 +15,10 @@ Module MD5
 
 
             For i = 0 To (targetData.Length - 1)
-                temp += targetData(i).ToString("x").PadLeft(2, "0")
+                md5hash += targetData(i).ToString("x").PadLeft(2, "0")
             Next
         End If
-        Return temp
+        Return md5hash
 
     End Function
 End Module

@@ -4,7 +4,7 @@ Public Class MOD_Install
     Public Certification As String
 
     Private Sub Execute()
-        Dim wc As New Download
+        Dim Download As New Download
         Dim strExeArgs() As String
         Dim apppath As String
         Dim strFiles As String
@@ -29,7 +29,7 @@ Public Class MOD_Install
             File_Info = New IO.FileInfo(strFiles)
             ' Logos from every subfolder land flat in Certification. Overwrite True lets a later
             ' file with the same name replace an earlier one.
-            My.computer.filesystem.movefile(strFiles, apppath & "\Media\Logos\Certification\" & File_Info.Name, True)
+            My.Computer.FileSystem.MoveFile(strFiles, apppath & "\Media\Logos\Certification\" & File_Info.Name, True)
         Next
 
         ' All three region folders are deleted, the chosen one too, so the move above must run
@@ -43,7 +43,7 @@ Public Class MOD_Install
 
         '---- StreamedMP 3D Backgrounds ----
         resources = My.Resources.Backgrounds_3D
-        wc.Extract(resources, apppath, ProgressBar1)
+        Download.Extract(resources, apppath, ProgressBar1)
         ProgressBar1.Visible = False
 
         ' Cleanes up the cache directory
@@ -72,8 +72,8 @@ Public Class MOD_Install
     Private Sub OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK1.Click
         Execute()
         Me.Hide()
-        Dim Form2 As New Weather
-        Form2.ShowDialog()
+        Dim WeatherForm As New Weather
+        WeatherForm.ShowDialog()
         Application.Exit()
     End Sub
 

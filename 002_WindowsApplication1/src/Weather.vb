@@ -8,10 +8,10 @@ Public Class Weather
     Public Linked_Weather_Full As String = "none"
 
     Private Sub WeatherImages()
-        Dim Download As New Download, url As String, defdir() As String, strDir As String
-        defdir = System.Environment.GetCommandLineArgs
+        Dim Download As New Download, url As String, strExeArgs() As String, strDir As String
+        strExeArgs = System.Environment.GetCommandLineArgs
         ' The first command-line argument is the skin folder holding BasicHome.xml.
-        strDir = defdir(1)
+        strDir = strExeArgs(1)
         ' A missing argument stops above, before anything is deleted. Every later failure in this
         ' method, such as a failed download or delete, is skipped and the next line runs.
         On Error Resume Next
@@ -49,15 +49,15 @@ Public Class Weather
     ''' throws out of OK_Click.
     ''' </summary>
     Private Sub WeatherSummaryMOD()
-        Dim defdir() As String, strDir As String, position As Integer
-        Dim strXML As String, xtitle1 As String, blockstart As Integer, blocklen As Integer
+        Dim strExeArgs() As String, strDir As String, position As Integer
+        Dim strXML As String, BasicHomeFile As String, blockstart As Integer, blocklen As Integer
         Dim CommentStartPosition As Integer, BlockStartComment As String, BlockEndComment As String, NewXML As String
 
-        defdir = System.Environment.GetCommandLineArgs
-        strDir = defdir(1)
-        xtitle1 = strDir & "\BasicHome.xml"
+        strExeArgs = System.Environment.GetCommandLineArgs
+        strDir = strExeArgs(1)
+        BasicHomeFile = strDir & "\BasicHome.xml"
 
-        strXML = File.ReadAllText(xtitle1)
+        strXML = File.ReadAllText(BasicHomeFile)
 
         'Check see if MOD already installed
         position = InStr(strXML, "<!--sellezo - Weather Summary MOD -->")
@@ -105,9 +105,9 @@ Public Class Weather
             MsgBox("Update location in BasicHome.xml not found.  Process aborted!", MsgBoxStyle.Critical, Me.Text)
             Exit Sub
         End If
-        ' blocklen is always 0 here, so BlockStartComment is empty and BlockEndComment is just
-        ' "--". The splice drops only the character at blockstart and puts "--", a line break and
-        ' the marker there.
+        ' blocklen is always 1 here, so BlockStartComment is the character at blockstart and
+        ' BlockEndComment is "--" and that character. The splice puts "--", that character, a line
+        ' break and the marker in its place.
         blockstart = blockstart - 24
         CommentStartPosition = blockstart
         blocklen = CommentStartPosition - blockstart + 1
@@ -121,7 +121,7 @@ Public Class Weather
 
         strXML = Strings.Left(strXML, blockstart - 1) & NewXML & Strings.Right(strXML, Len(strXML) - CommentStartPosition)
 
-        File.WriteAllText(xtitle1, strXML)
+        File.WriteAllText(BasicHomeFile, strXML)
 
     End Sub
 
@@ -130,15 +130,15 @@ Public Class Weather
     ''' matters. It reads the file after WeatherSummaryMOD has written it.
     ''' </summary>
     Private Sub ClockWeatherMOD()
-        Dim defdir() As String, strDir As String, position As Integer
-        Dim strXML As String, xtitle1 As String, blockstart As Integer, blocklen As Integer
+        Dim strExeArgs() As String, strDir As String, position As Integer
+        Dim strXML As String, BasicHomeFile As String, blockstart As Integer, blocklen As Integer
         Dim CommentStartPosition As Integer, BlockStartComment As String, BlockEndComment As String, NewXML As String
 
-        defdir = System.Environment.GetCommandLineArgs
-        strDir = defdir(1)
-        xtitle1 = strDir & "\BasicHome.xml"
+        strExeArgs = System.Environment.GetCommandLineArgs
+        strDir = strExeArgs(1)
+        BasicHomeFile = strDir & "\BasicHome.xml"
 
-        strXML = File.ReadAllText(xtitle1)
+        strXML = File.ReadAllText(BasicHomeFile)
 
         'Check see if MOD already installed
         position = InStr(strXML, "<!--sellezo - Clock/Weather MOD -->")
@@ -230,7 +230,7 @@ Public Class Weather
         NewXML = BlockEndComment & vbNewLine & "<!--sellezo - Clock/Weather MOD -->"
         strXML = Strings.Left(strXML, blockstart - 1) & NewXML & Strings.Right(strXML, Len(strXML) - CommentStartPosition)
 
-        File.WriteAllText(xtitle1, strXML)
+        File.WriteAllText(BasicHomeFile, strXML)
     End Sub
 
     Private Sub AllLinked_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AllLinked.Click
