@@ -3,7 +3,6 @@ Imports System.Drawing 'needed to manipulate images
 
 Public Class Choose_Images
 
-    Dim i(3) As Integer
     Dim path As String
     Dim MPpath As String
     Dim TVpath As String
@@ -201,37 +200,37 @@ Public Class Choose_Images
     ''' already marked and nest the markers.
     ''' </summary>
     Private Sub Reset_BasicHome(ByVal filePath As String)
-        Dim test As String = System.IO.File.ReadAllText(filePath)
+        Dim strXML As String = System.IO.File.ReadAllText(filePath)
         Dim last As Integer
         Dim length As Integer
         Dim element As String
-        Dim start As Integer = InStr(test, "<!-- sellezo Start -->") 'locate the first instance of the sellezo edit
+        Dim start As Integer = InStr(strXML, "<!-- sellezo Start -->") 'locate the first instance of the sellezo edit
         While start > 0
             If start > 0 Then
                 ' The search starts at start + 1 so that it skips the marker's own "<" and lands
                 ' on the commented-out original section that Update_BasicHome wrapped as
                 ' "<!--type>...</texture-->".
-                start = InStr(start + 1, test, "<")
+                start = InStr(start + 1, strXML, "<")
                 ' Adding 2 moves last from the first "-" of "-->" onto its closing ">". For
                 ' example, with start at 10 and "-->" at 50, last is 52 and the section length is
                 ' 43.
-                last = InStr(start, test, "-->") + 2 'get end of background section
+                last = InStr(start, strXML, "-->") + 2 'get end of background section
                 length = last - start + 1 'get length of background section
-                element = Mid(test, start, length) 'get background section
+                element = Mid(strXML, start, length) 'get background section
                 ' Stripping "!--" and then "--" turns the wrapped section back into
                 ' "<type>...</texture>".
                 element = element.Replace("!--", "")
                 element = element.Replace("--", "")
                 ' The marker position is looked up again because start was moved past the marker
                 ' above.
-                start = InStr(test, "<!-- sellezo Start -->")
-                last = InStr(test, "<!-- sellezo End -->") + 19 'get end of background section
+                start = InStr(strXML, "<!-- sellezo Start -->")
+                last = InStr(strXML, "<!-- sellezo End -->") + 19 'get end of background section
                 length = last - start + 1 'get length of background section
-                test = test.Replace(Mid(test, start, last - start + 1), element)
-                System.IO.File.WriteAllText(filePath, test)
+                strXML = strXML.Replace(Mid(strXML, start, last - start + 1), element)
+                System.IO.File.WriteAllText(filePath, strXML)
                 ' The text is searched again from the top after each rewrite, so every marked
                 ' block (one per category) is restored before the loop ends.
-                start = InStr(test, "<!-- sellezo Start -->")
+                start = InStr(strXML, "<!-- sellezo Start -->")
             End If
         End While
     End Sub
@@ -245,23 +244,23 @@ Public Class Choose_Images
         If MPListselected.Items.Count > 0 Then
             ' The file is read again for each category because the previous category may already
             ' have rewritten it.
-            Dim test As String = System.IO.File.ReadAllText(filePath)
+            Dim strXML As String = System.IO.File.ReadAllText(filePath)
             Dim last As Integer
             Dim length As Integer
             Dim element As String
-            Dim start As Integer = InStr(test, "<description>MOVIES BACKGROUND 1</description>") 'locate the first instance of the search string
+            Dim start As Integer = InStr(strXML, "<description>MOVIES BACKGROUND 1</description>") 'locate the first instance of the search string
             If start = 0 Then 'if not found
-                start = InStr(test, "<description>MOVIES") 'try alternative search criteria
+                start = InStr(strXML, "<description>MOVIES") 'try alternative search criteria
                 If start = 0 Then 'if not found
                     MsgBox("Movies update location in BasicHome.xml not found.  Update skipped!", MsgBoxStyle.Critical, Me.Text) 'display a message
                     GoTo TV
                 End If
             End If
-            start = InStr(start, test, "<type>image</type>") 'find the first instance of image after the search string
+            start = InStr(start, strXML, "<type>image</type>") 'find the first instance of image after the search string
             ' "</texture>" is 10 characters long, so adding 9 lands last on its closing ">".
-            last = InStr(start, test, "</texture>") + 9 'get end of background section
+            last = InStr(start, strXML, "</texture>") + 9 'get end of background section
             length = last - start + 1 'get length of background section
-            element = Mid(test, start, length) 'get background section
+            element = Mid(strXML, start, length) 'get background section
             ' The section is commented out by putting "!--" after its first "<" and "--" before
             ' its last ">". Reset_BasicHome removes exactly these strings, so both methods must
             ' change together.
@@ -270,57 +269,57 @@ Public Class Choose_Images
             ' be the same folder that Copy_Selected fills.
             element = "<!-- sellezo Start -->" & vbNewLine & "      " & element & vbNewLine & "      <type>multiimage</type>" & vbNewLine & "      <imagepath>" & MPpath & "</imagepath>" & vbNewLine & "      <timeperimage>5000</timeperimage>" & vbNewLine & "      <fadetime>800</fadetime>" & vbNewLine & "      <randomize>yes</randomize>" & vbNewLine & "      <loop>yes</loop>" & vbNewLine & "      <!-- sellezo End -->"
 
-            test = test.Replace(Mid(test, start, last - start + 1), element)
-            System.IO.File.WriteAllText(filePath, test)
+            strXML = strXML.Replace(Mid(strXML, start, last - start + 1), element)
+            System.IO.File.WriteAllText(filePath, strXML)
         End If
 
         'TV Series
 TV:     If TVListselected.Items.Count > 0 Then
-            Dim test As String = System.IO.File.ReadAllText(filePath)
+            Dim strXML As String = System.IO.File.ReadAllText(filePath)
             Dim last As Integer
             Dim length As Integer
             Dim element As String
-            Dim start As Integer = InStr(test, "<description>SERIES BACKGROUND 1</description>") 'locate the first instance of the search string
+            Dim start As Integer = InStr(strXML, "<description>SERIES BACKGROUND 1</description>") 'locate the first instance of the search string
             If start = 0 Then 'if not found
-                start = InStr(test, "<description>SERIES") 'try alternative search criteria
+                start = InStr(strXML, "<description>SERIES") 'try alternative search criteria
                 If start = 0 Then 'if not found
                     MsgBox("TVSeries update location in BasicHome.xml not found.  Update skipped!", MsgBoxStyle.Critical, Me.Text) 'display a message
                     GoTo Music
                 End If
             End If
-            start = InStr(start, test, "<type>image</type>") 'find the first instance of image after the search string
-            last = InStr(start, test, "</texture>") + 9 'get end of background section
+            start = InStr(start, strXML, "<type>image</type>") 'find the first instance of image after the search string
+            last = InStr(start, strXML, "</texture>") + 9 'get end of background section
             length = last - start + 1 'get length of background section
-            element = Mid(test, start, length) 'get background section
+            element = Mid(strXML, start, length) 'get background section
             element = Strings.Left(element, 1) & "!--" & Mid(element, 2, length - 2) & "--" & Strings.Right(element, 1)
             element = "<!-- sellezo Start -->" & vbNewLine & "      " & element & vbNewLine & "      <type>multiimage</type>" & vbNewLine & "      <imagepath>" & TVpath & "</imagepath>" & vbNewLine & "      <timeperimage>5000</timeperimage>" & vbNewLine & "      <fadetime>800</fadetime>" & vbNewLine & "      <randomize>yes</randomize>" & vbNewLine & "      <loop>yes</loop>" & vbNewLine & "      <!-- sellezo End -->"
 
-            test = test.Replace(Mid(test, start, last - start + 1), element)
-            System.IO.File.WriteAllText(filePath, test)
+            strXML = strXML.Replace(Mid(strXML, start, last - start + 1), element)
+            System.IO.File.WriteAllText(filePath, strXML)
 
         End If
         'Music
 Music:  If MusicListselected.Items.Count > 0 Then
-            Dim test As String = System.IO.File.ReadAllText(filePath)
+            Dim strXML As String = System.IO.File.ReadAllText(filePath)
             Dim last As Integer
             Dim length As Integer
             Dim element As String
             ' Unlike movies and series, music has no shorter fallback search. Because it is the
             ' last category, leaving the sub here skips nothing else.
-            Dim start As Integer = InStr(test, "<description>MUSIC BACKGROUND 1</description>") 'locate the first instance of the search string
+            Dim start As Integer = InStr(strXML, "<description>MUSIC BACKGROUND 1</description>") 'locate the first instance of the search string
             If start = 0 Then 'if not found
                 MsgBox("Music update location in BasicHome.xml not found.  Update skipped!", MsgBoxStyle.Critical, Me.Text) 'display a message
                 Exit Sub 'quit sub
             End If
-            start = InStr(start, test, "<type>image</type>") 'find the first instance of image after the search string
-            last = InStr(start, test, "</texture>") + 9 'get end of background section
+            start = InStr(start, strXML, "<type>image</type>") 'find the first instance of image after the search string
+            last = InStr(start, strXML, "</texture>") + 9 'get end of background section
             length = last - start + 1 'get length of background section
-            element = Mid(test, start, length) 'get background section
+            element = Mid(strXML, start, length) 'get background section
             element = Strings.Left(element, 1) & "!--" & Mid(element, 2, length - 2) & "--" & Strings.Right(element, 1)
             element = "<!-- sellezo Start -->" & vbNewLine & "      " & element & vbNewLine & "      <type>multiimage</type>" & vbNewLine & "      <imagepath>" & Musicpath & "</imagepath>" & vbNewLine & "      <timeperimage>5000</timeperimage>" & vbNewLine & "      <fadetime>800</fadetime>" & vbNewLine & "      <randomize>yes</randomize>" & vbNewLine & "      <loop>yes</loop>" & vbNewLine & "      <!-- sellezo End -->"
 
-            test = test.Replace(Mid(test, start, last - start + 1), element)
-            System.IO.File.WriteAllText(filePath, test)
+            strXML = strXML.Replace(Mid(strXML, start, last - start + 1), element)
+            System.IO.File.WriteAllText(filePath, strXML)
 
         End If
     End Sub
