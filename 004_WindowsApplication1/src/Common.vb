@@ -13,28 +13,28 @@ Public Class Common
             Dim CharText As String
             Dim xml As String = System.IO.File.ReadAllText(xmldoc)
 
-            Dim ix2, i2, ln As Integer
+            Dim startPos, endPos, length As Integer
             ' The tag is matched literally, spaces included, so a differently spaced tag is not
             ' found.
-            ix2 = InStr(xml, "<Dir id = ""Skin"">")
-            If ix2 > 0 Then
-                ix2 = InStr(ix2, xml, "<Path>")
-                i2 = InStr(ix2, xml, "</Path>")
-                ix2 = ix2 + Len("<Path>")
-                ln = i2 - ix2
-                CharText = Mid(xml, ix2, ln)
+            startPos = InStr(xml, "<Dir id = ""Skin"">")
+            If startPos > 0 Then
+                startPos = InStr(startPos, xml, "<Path>")
+                endPos = InStr(startPos, xml, "</Path>")
+                startPos = startPos + Len("<Path>")
+                length = endPos - startPos
+                CharText = Mid(xml, startPos, length)
                 'this may contain an environment variable, so check if we need to replace it
-                ix2 = InStr(CharText, "%")
+                startPos = InStr(CharText, "%")
                 Dim SkinD, EnvV As String
                 Dim TmpD As String
                 ' Only the first %NAME% pair is expanded; "%X%\skin\" becomes the value of X
                 ' followed by "\skin\".
-                If ix2 > 0 Then
+                If startPos > 0 Then
                     'need to find the environment variable name
-                    ix2 = ix2 + 1
-                    i2 = InStr(ix2, CharText, "%")
-                    ln = i2 - ix2
-                    EnvV = Mid(CharText, ix2, ln)
+                    startPos = startPos + 1
+                    endPos = InStr(startPos, CharText, "%")
+                    length = endPos - startPos
+                    EnvV = Mid(CharText, startPos, length)
                     TmpD = System.Environment.GetEnvironmentVariable(EnvV)
                     If TmpD = Nothing Then
                         TmpD = System.Environment.GetEnvironmentVariable("ALLUSERSPROFILE") & "\Application Data"

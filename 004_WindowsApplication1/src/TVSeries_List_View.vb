@@ -4,20 +4,20 @@ Public Class TVSeries_List_View
         Dim common As New Common
         Dim SkinPath As String
         SkinPath = common.GetSkinPath()
-        Dim t As String = My.Resources.TVSeries_Fanart_Facade
+        Dim facade As String = My.Resources.TVSeries_Fanart_Facade
 
-        Dim posY, comment As Integer
+        Dim posY, height As Integer
         ' Size ranges 5–15; at the default 10 rows, posY = 255, height = 425 and height1 = 465.
         posY = 465 - (Size.Value - 5) * 42
-        comment = 210 + (Size.Value - 5) * 43
+        height = 210 + (Size.Value - 5) * 43
         ' Str$ pads non-negative numbers with a leading space, which LTrim removes.
-        t = t.Replace("[posY]", LTrim(Str$(posY)))
-        t = t.Replace("[height]", LTrim(Str$(comment)))
-        comment = 250 + (Size.Value - 5) * 43
-        t = t.Replace("[height1]", LTrim(Str$(comment)))
+        facade = facade.Replace("[posY]", LTrim(Str$(posY)))
+        facade = facade.Replace("[height]", LTrim(Str$(height)))
+        height = 250 + (Size.Value - 5) * 43
+        facade = facade.Replace("[height1]", LTrim(Str$(height)))
 
         ' update the TVSeries.Fanart.Facade.xml file
-        My.Computer.FileSystem.WriteAllText(SkinPath & "TVSeries.Fanart.Facade.xml", t, False)
+        My.Computer.FileSystem.WriteAllText(SkinPath & "TVSeries.Fanart.Facade.xml", facade, False)
 
 
     End Sub
@@ -30,8 +30,8 @@ Public Class TVSeries_List_View
 
     Private Sub TVSeries_List_View_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         ' execute the House Keeping Process
-        Dim STask As New Housekeeping
-        STask.HouseKeeping()
+        Dim Housekeeping As New Housekeeping
+        Housekeeping.HouseKeeping()
     End Sub
 
 End Class
