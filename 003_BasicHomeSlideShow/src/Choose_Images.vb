@@ -8,6 +8,18 @@ Public Class Choose_Images
     Dim TVpath As String
     Dim Musicpath As String
 
+    ''' <summary>
+    ''' The file is opened for reading only. The image returned is a copy that does not need the
+    ''' stream, which is closed even when the file is not an image.
+    ''' </summary>
+    Private Function LoadImage(ByVal path_name As String) As Image
+        Using fs As New FileStream(path_name, FileMode.Open, FileAccess.Read)
+            Using loaded As Image = Image.FromStream(fs)
+                Return New Bitmap(loaded)
+            End Using
+        End Using
+    End Function
+
     Private Sub ListView_Initialise(ByRef LVB As ListView, ByRef ILB As ImageList, ByRef LVS As ListView, ByRef ILS As ImageList, ByVal newpath As String)
         'clear existing image lists
         ILB.Images.Clear()
@@ -17,7 +29,6 @@ Public Class Choose_Images
         If FileIO.FileSystem.DirectoryExists(newpath) Then
             Dim file_name As String
             Dim path_name As String
-            Dim fs As FileStream
             Dim ImageKey As String
 
             For Each path_name In Directory.GetFiles(newpath)
@@ -27,17 +38,7 @@ Public Class Choose_Images
                     ' The key is a new GUID rather than the file name, so a thumbnail can move
                     ' between the two lists without its key clashing.
                     ImageKey = System.Guid.NewGuid.ToString
-                    ' Opened for reading only. The image kept is a copy that does not need the
-                    ' stream, which is closed even when the file is not an image.
-                    fs = New FileStream(path_name, FileMode.Open, FileAccess.Read)
-                    Dim AnImage As Image
-                    Try
-                        Using loaded As Image = Image.FromStream(fs)
-                            AnImage = New Bitmap(loaded)
-                        End Using
-                    Finally
-                        fs.Close()
-                    End Try
+                    Dim AnImage As Image = LoadImage(path_name)
                     ILS.Images.Add(ImageKey, AnImage)
                     LVS.Items.Add(file_name, ImageKey)
                 End If
@@ -47,7 +48,6 @@ Public Class Choose_Images
         'add new backdrop images to the backdrop list
         Dim file_name2 As String
         Dim path_name2 As String
-        Dim fs2 As FileStream
         Dim ImageKey2 As String
 
         ' The main backdrop folder must exist, or Directory.GetFiles throws.
@@ -58,15 +58,7 @@ Public Class Choose_Images
                 ' appears in only one of the two lists.
                 If LVS.FindItemWithText(file_name2) Is Nothing Then 'check that the file isn't already in the selected list
                     ImageKey2 = System.Guid.NewGuid.ToString
-                    fs2 = New FileStream(path_name2, FileMode.Open, FileAccess.Read)
-                    Dim AnImage2 As Image
-                    Try
-                        Using loaded As Image = Image.FromStream(fs2)
-                            AnImage2 = New Bitmap(loaded)
-                        End Using
-                    Finally
-                        fs2.Close()
-                    End Try
+                    Dim AnImage2 As Image = LoadImage(path_name2)
                     ILB.Images.Add(ImageKey2, AnImage2)
                     LVB.Items.Add(file_name2, ImageKey2)
                 End If
